@@ -12,6 +12,33 @@ Partial Public Class Form1
         AddHandler Load, AddressOf Form1_Load
     End Sub
 
+    ''' <summary>
+    ''' Fills the module's tables. gon and ji hold the ten stems and twelve branches from 1. Chi and
+    ''' Oong hold, for each of the 64 compass sectors of 5.625 degrees clockwise from north, the
+    ''' early-heaven number of the sign's upper trigram and of the trigram compared line by line.
+    ''' </summary>
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        PI = Math.PI
+        PI2 = 2 * PI
+        Const Stems As String = "甲乙丙丁戊己庚辛壬癸"
+        Const Branches As String = "子丑寅卯辰巳午未申酉戌亥"
+        Const ChiRing As String = "1672834916728349167283491672834994382761943827619438276194382761"
+        Const OongRing As String = "8349167238946127498372169438276183491672389461274983721694382761"
+        Dim k As Integer
+        For k = 1 To 10
+            gon(k) = Mid(Stems, k, 1)
+        Next
+        For k = 1 To 12
+            ji(k) = Mid(Branches, k, 1)
+        Next
+        For k = 1 To 64
+            Chi(k) = Mid(ChiRing, k, 1)
+            Oong(k) = Mid(OongRing, k, 1)
+        Next
+        DinM = New Integer() {0, 31, 28, 31, 30, 31, 30, 31, 31, 30, 31, 30, 31}
+        PopupLocation = New Point(28, 20)
+    End Sub
+
     ' The main entry point for the application.
 
     Public Shared Sub Main()

@@ -76,7 +76,7 @@ Module Module1
         '**************************************************
         tem = HR - 8
 
-        XX = GetH(kday, MM, YY + 543)
+        XX = GetH(DD, MM, YY + 543)
         XJD = XX + 233050
         Ne = XJD - 730427 + tem / 24
 
