@@ -344,7 +344,7 @@ Partial Public Class Form1
             If IsNumeric(TB.Text) Then
                 Dim a As Integer = Integer.Parse(TB.Text)
                 ' Pads a single digit with a leading zero. For example, 7 becomes 07.
-                If a >= 0 And a < 10 Then TB.Text = "0" & TB.Text
+                If a >= 0 And a < 10 And TB.Text.Length = 1 Then TB.Text = "0" & TB.Text
             Else
                 e.Cancel = True
             End If

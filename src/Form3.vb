@@ -552,7 +552,7 @@ Public Class Form3
         mm = Val(Form1.TextBoxMonth.Text)
         Dmj = DinM(mm)
         ListBoxDay.Items.Clear()
-        yN = 1 ' count number of date
+        yN = 0 ' count number of date
         'Option for byy
         For DD = 1 To Dmj
             TextBoxDay.Text = Str(DD)

@@ -18,6 +18,9 @@ Public Class Form1Tests
                                   license.ButtonOK.PerformClick()
                               End Sub)
                    Assert.IsType(Of Fengshui.FormLicense)(shown)
+                   ' The code compared is the one typed: the dialog is hidden, not disposed.
+                   Assert.Same(shown, Ui.Forms.FormLicense)
+                   Assert.Equal("WRONG", Ui.Forms.FormLicense.TextBoxCode.Text)
                    Assert.False(f.PanelLogo.Visible)
                    Assert.True(f.IsDisposed)
                End Sub)
@@ -89,8 +92,9 @@ Public Class Form1Tests
                    Dim f = Ui.StartForm1()
                    f.TextBoxDay.Text = "7"
                    f.TextBoxMonth.Text = "12"
+                   f.TextBoxHour.Text = "09"
                    Assert.True(f.ValidateChildren())
-                   Assert.Equal({"07", "12"}, {f.TextBoxDay.Text, f.TextBoxMonth.Text})
+                   Assert.Equal({"07", "12", "09"}, {f.TextBoxDay.Text, f.TextBoxMonth.Text, f.TextBoxHour.Text})
                    f.TextBoxMonth.Text = "1x"
                    Assert.False(f.ValidateChildren())
                    Assert.Equal("1x", f.TextBoxMonth.Text)

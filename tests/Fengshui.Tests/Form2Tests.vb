@@ -1,15 +1,10 @@
 ''' <summary>Jobs J7 to J10 of shared/JOBS.md: Form2 opened from Form1's ButtonGo.</summary>
 Public Class Form2Tests
 
-    Private Shared Function OpenForm2() As Fengshui.Form2
-        Ui.Chart("01", "01", "2543", "12", "00").ButtonGo.PerformClick()
-        Return Ui.Forms.Form2
-    End Function
-
     <Fact>
     Public Sub J7_GoShowsTheSignsAndTheDateLine()
         Ui.Run(Sub()
-                   Dim f2 = OpenForm2()
+                   Dim f2 = Ui.OpenForm2()
                    Assert.True(f2.Visible)
                    Assert.Equal("12:00 01/01/2543", f2.TextBoxDate.Text)
                    For Each p In {f2.PictureBoxYearUp, f2.PictureBoxYearLo, f2.PictureBoxTimeUp, f2.PictureBoxTimeLo, f2.PictureBoxM5, f2.PictureBoxM6, f2.PictureBoxM7, f2.PictureBoxM8}
@@ -21,7 +16,7 @@ Public Class Form2Tests
     <Fact>
     Public Sub J8_RulesMarkWhatAgreesWithTheDaySkipEmptyBoxesAndDrawTheBirthYear()
         Ui.Run(Sub()
-                   Dim f2 = OpenForm2()
+                   Dim f2 = Ui.OpenForm2()
                    ' Day 戊午 is sector 35 (Chi 3, Oong 4); year 己卯 sector 19 (7, 8); month 丙子
                    ' sector 2 (6, 3); the hour is 戊午 again.
                    f2.TextBoxSit.Text = "100"
@@ -53,7 +48,7 @@ Public Class Form2Tests
     <Fact>
     Public Sub J9_PickersRecomputeAndCopyTheDateAndTimeToForm1()
         Ui.Run(Sub()
-                   Dim f2 = OpenForm2()
+                   Dim f2 = Ui.OpenForm2()
                    Dim f1 = Ui.Forms.Form1
                    f2.ButtonTime.PerformClick()
                    Assert.True(f2.PanelSelectTime.Visible)
@@ -81,7 +76,7 @@ Public Class Form2Tests
     <Fact>
     Public Sub J10_BackHidesForm2AndForm1RedrawsItsChart()
         Ui.Run(Sub()
-                   Dim f2 = OpenForm2()
+                   Dim f2 = Ui.OpenForm2()
                    Dim f1 = Ui.Forms.Form1
                    f1.PictureBoxTimeLo.Image = Nothing
                    f1.TextBoxLS1.Text = ""

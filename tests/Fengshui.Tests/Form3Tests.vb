@@ -1,28 +1,30 @@
 ''' <summary>Jobs J11 to J14 of shared/JOBS.md: Form3 opened from Form2's second menu.</summary>
 Public Class Form3Tests
 
-    Private Shared Function OpenForm2() As Fengshui.Form2
-        Ui.Chart("01", "01", "2543", "12", "00").ButtonGo.PerformClick()
-        Return Ui.Forms.Form2
-    End Function
-
     <Fact>
     Public Sub J11_DayOnlyRuleListsTheDaysThatAgreeWithMonthAndYear()
         Ui.Run(Sub()
-                   OpenForm2().MenuItem2_4.PerformClick()
+                   Ui.OpenForm2().MenuItem2_4.PerformClick()
                    Dim f3 = Ui.Forms.Form3
                    Assert.True(f3.Visible)
                    f3.MenuItem1_1.PerformClick()
                    ' Year Chi 7; month Chi 6 until the 5th (丙子), then 4 (丁丑).
                    Assert.Equal({"03  7    6    7", "11  9    4    7", "14  9    4    7", "20  4    4    7", "26  4    4    7", "28  9    4    7"}, Ui.Items(f3.ListBoxDay))
                    Assert.Equal(1, Fengshui.DD)
+
+                   ' In December 2018 every day passes the combined rule; all 31 fit gDate.
+                   Dim f1 = Ui.Forms.Form1
+                   f1.TextBoxMonth.Text = "12" : f1.TextBoxYear.Text = "2561"
+                   f1.ButtonCal.PerformClick()
+                   f3.MenuItem1_4.PerformClick()
+                   Assert.Equal(31, f3.ListBoxDay.Items.Count)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub J12_DirectionRuleAlsoNeedsTheDirectionAndBirthYearAndWarnsOfAnEmptyBox()
         Ui.Run(Sub()
-                   Dim f2 = OpenForm2()
+                   Dim f2 = Ui.OpenForm2()
                    f2.TextBoxBirthYear.Text = "2500"
                    f2.MenuItem2_1.PerformClick()
                    Dim f3 = Ui.Forms.Form3
@@ -40,7 +42,7 @@ Public Class Form3Tests
     <Fact>
     Public Sub J13_FindListsThePeriodsOfTheSelectedDay()
         Ui.Run(Sub()
-                   OpenForm2().MenuItem2_4.PerformClick()
+                   Ui.OpenForm2().MenuItem2_4.PerformClick()
                    Dim f3 = Ui.Forms.Form3
                    f3.MenuItem1_1.PerformClick()
                    f3.ButtonFind.PerformClick()
@@ -57,7 +59,7 @@ Public Class Form3Tests
     <Fact>
     Public Sub J14_BackPassesTheDayAndPeriodToForm1AndForm2()
         Ui.Run(Sub()
-                   Dim f2 = OpenForm2()
+                   Dim f2 = Ui.OpenForm2()
                    Dim f1 = Ui.Forms.Form1
                    f2.MenuItem2_4.PerformClick()
                    Dim f3 = Ui.Forms.Form3

@@ -50,6 +50,12 @@ Friend Module Ui
         Return f
     End Function
 
+    ''' <summary>Draws 1 Jan 2543 (2000) at 12:00 and opens Form2 with ButtonGo.</summary>
+    Function OpenForm2() As Fengshui.Form2
+        Chart("01", "01", "2543", "12", "00").ButtonGo.PerformClick()
+        Return Forms.Form2
+    End Function
+
     ''' <summary>
     ''' Runs action and answers each modal dialog it opens with answer (or closes a message box);
     ''' returns the message boxes' texts.
