@@ -51,7 +51,7 @@ Public Class Form1Tests
                    Dim f = Ui.Chart("01", "01", "2543", "12", "00")
                    ' 1 Jan 2000 at noon: 己卯 丙子 戊午 戊午, luck pillars backwards for a man.
                    Assert.Equal({6, 4, 3, 1, 5, 7, 5, 7}, {Fengshui.Yu, Fengshui.Yl, Fengshui.Mu, Fengshui.Ml, Fengshui.Du, Fengshui.Dlow, Fengshui.Hu, Fengshui.Hl})
-                   Assert.Equal("己卯丙子戊午戊午", Fengshui.ys & Fengshui.yb & Fengshui.ms & Fengshui.ji(Fengshui.Ml) & Fengshui.ds & Fengshui.db & Fengshui.hs & Fengshui.ji(Fengshui.Hl))
+                   Assert.Equal("己卯丙子戊午戊午", Ui.Pillars())
                    Assert.Equal(-1, Fengshui.FW)
                    Assert.Equal({2, 1, 10, 9, 8, 7, 6, 5}, Fengshui.ls.Skip(1))
                    Assert.Equal({12, 11, 10, 9, 8, 7, 6, 5}, Fengshui.lb.Skip(1))
@@ -63,7 +63,7 @@ Public Class Form1Tests
 
                    f.TextBoxDay.Text = "15" : f.TextBoxMonth.Text = "06" : f.TextBoxYear.Text = "2567" : f.TextBoxHour.Text = "10" : f.TextBoxMinute.Text = "30"
                    f.ButtonCal.PerformClick()
-                   Assert.Equal("甲辰庚午庚戌辛巳", Fengshui.ys & Fengshui.yb & Fengshui.ms & Fengshui.ji(Fengshui.Ml) & Fengshui.ds & Fengshui.db & Fengshui.hs & Fengshui.ji(Fengshui.Hl))
+                   Assert.Equal("甲辰庚午庚戌辛巳", Ui.Pillars())
                End Sub)
     End Sub
 
@@ -193,11 +193,11 @@ Public Class Form1Tests
     Public Sub At23TheDayAndHourMoveToTheNextDayButTheSunStaysOnTheTypedDay()
         Ui.Run(Sub()
                    Dim f = Ui.Chart("03", "02", "2567", "22", "30")
-                   Assert.Equal("癸卯乙丑丁酉辛亥", Fengshui.ys & Fengshui.yb & Fengshui.ms & Fengshui.ji(Fengshui.Ml) & Fengshui.ds & Fengshui.db & Fengshui.hs & Fengshui.ji(Fengshui.Hl))
+                   Assert.Equal("癸卯乙丑丁酉辛亥", Ui.Pillars())
                    f.TextBoxHour.Text = "23"
                    f.ButtonCal.PerformClick()
                    ' The spring start is on the afternoon of 4 Feb 2024, so year and month stay.
-                   Assert.Equal("癸卯乙丑戊戌壬子", Fengshui.ys & Fengshui.yb & Fengshui.ms & Fengshui.ji(Fengshui.Ml) & Fengshui.ds & Fengshui.db & Fengshui.hs & Fengshui.ji(Fengshui.Hl))
+                   Assert.Equal("癸卯乙丑戊戌壬子", Ui.Pillars())
                End Sub)
     End Sub
 End Class

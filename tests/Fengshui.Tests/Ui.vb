@@ -89,6 +89,11 @@ Friend Module Ui
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>The four pillars MainCal drew: year, month, day and hour, stem then branch.</summary>
+    Function Pillars() As String
+        Return Fengshui.ys & Fengshui.yb & Fengshui.ms & Fengshui.ji(Fengshui.Ml) & Fengshui.ds & Fengshui.db & Fengshui.hs & Fengshui.ji(Fengshui.Hl)
+    End Function
+
     Function Items(ByVal list As ListBox) As List(Of String)
         Return list.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToList()
     End Function
