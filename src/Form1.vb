@@ -73,10 +73,15 @@ Partial Public Class Form1
         PanelSelectDate.BringToFront()
 
         If TextBoxYear.Text <> "" And TextBoxMonth.Text <> "" And TextBoxDay.Text <> "" And IsNumeric(TextBoxDay.Text) And IsNumeric(TextBoxMonth.Text) And IsNumeric(TextBoxYear.Text) Then
-            ' Converts the Buddhist year back to Gregorian by subtracting 543.
-            Dim TempDate As New DateTime(Integer.Parse(TextBoxYear.Text) - 543, Integer.Parse(TextBoxMonth.Text), Integer.Parse(TextBoxDay.Text))
-            MonthCalendar1.SelectionStart = TempDate
-            MonthCalendar1.SelectionEnd = TempDate
+            ' Converts the Buddhist year back to Gregorian by subtracting 543. Boxes that make no
+            ' date, such as 31/02 or a day of 1.5, leave the calendar as it was.
+            Try
+                Dim TempDate As New DateTime(Integer.Parse(TextBoxYear.Text) - 543, Integer.Parse(TextBoxMonth.Text), Integer.Parse(TextBoxDay.Text))
+                MonthCalendar1.SelectionStart = TempDate
+                MonthCalendar1.SelectionEnd = TempDate
+            Catch ex As ArgumentOutOfRangeException
+            Catch ex As FormatException
+            End Try
         End If
     End Sub
 
@@ -135,11 +140,13 @@ Partial Public Class Form1
 
     Private Sub ButtonTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonTime.Click
         PanelSelectTime.Location = PopupLocation
-        If TextBoxHour.Text <> "" And IsNumeric(TextBoxHour.Text) Then
-            NumericUpDownHour.Value = Integer.Parse(TextBoxHour.Text)
+        ' A box that holds no whole number within the picker's range leaves the picker as it was.
+        Dim n As Integer
+        If Integer.TryParse(TextBoxHour.Text, n) And n >= NumericUpDownHour.Minimum And n <= NumericUpDownHour.Maximum Then
+            NumericUpDownHour.Value = n
         End If
-        If TextBoxMinute.Text <> "" And IsNumeric(TextBoxMinute.Text) Then
-            NumericUpDownMin.Value = Integer.Parse(TextBoxMinute.Text)
+        If Integer.TryParse(TextBoxMinute.Text, n) And n >= NumericUpDownMin.Minimum And n <= NumericUpDownMin.Maximum Then
+            NumericUpDownMin.Value = n
         End If
         PanelSelectTime.Visible = True
         PanelSelectTime.BringToFront()
@@ -342,9 +349,10 @@ Partial Public Class Form1
         Dim TB As TextBox = CType(sender, TextBox)
         If TB.Text.Length > 0 Then
             If IsNumeric(TB.Text) Then
-                Dim a As Integer = Integer.Parse(TB.Text)
-                ' Pads a single digit with a leading zero. For example, 7 becomes 07.
-                If a >= 0 And a < 10 And TB.Text.Length = 1 Then TB.Text = "0" & TB.Text
+                Dim a As Integer
+                ' Pads a single digit with a leading zero. For example, 7 becomes 07. A number that
+                ' is no whole number, such as 1.5, passes unpadded; Cal then reports its value.
+                If Integer.TryParse(TB.Text, a) And a >= 0 And a < 10 And TB.Text.Length = 1 Then TB.Text = "0" & TB.Text
             Else
                 e.Cancel = True
             End If
@@ -376,7 +384,8 @@ Partial Public Class Form1
     Private Sub RadioButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButtonMale.Click, RadioButtonFemale.Click
         ' Recalculates only when all five date and time boxes have text.
         If TextBoxDay.Text <> "" And TextBoxMonth.Text <> "" And TextBoxYear.Text <> "" And TextBoxHour.Text <> "" And TextBoxMinute.Text <> "" Then
-            DoCal()
+            ValidateAllInputs()
+            If ValidateOk Then DoCal()
         End If
     End Sub
 

@@ -419,9 +419,9 @@ Public Class Form2
             GoTo sit
         End If
         ' 5.625 = 360 / 64, so each direction sector is 5.625 degrees wide. Example: 100 degrees
-        ' gives Int(17.78) + 1 = 18, and image index 17. Dl has to stay within 1..64 to match
-        ' ImageList1.
-        Dl = Int(t / 5.625) + 1
+        ' gives Int(17.78) + 1 = 18, and image index 17. Mod 64 brings 360 degrees, north again,
+        ' back to sector 1, so Dl stays within 1..64 to match ImageList1.
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
         Zdaylow = Val(Chi(Zday))
@@ -440,7 +440,7 @@ sit:
         End If
         TextBoxT4.Text = "นั่ง"
         t = Val(TextBoxSit.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
         Zdaylow = Val(Chi(Zday))
         DirQi = Val(Chi(Dl))
@@ -453,7 +453,7 @@ sit:
 front:
         If Len(TextBoxFront.Text) = 0 Then GoTo 13
         t = Val(TextBoxFront.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
         Zdaylow = Val(Chi(Zday))
@@ -495,7 +495,7 @@ front:
         If Len(TextBoxDoing.Text) = 0 Then
             GoTo sit
         End If
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำการ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
         Zdaylow = Val(Chi(Zday))
@@ -510,7 +510,7 @@ sit:
         If Len(TextBoxSit.Text) = 0 Then GoTo front
         TextBoxT4.Text = "นั่ง"
         t = Val(TextBoxSit.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
         Zdaylow = Val(Chi(Zday))
@@ -525,7 +525,7 @@ sit:
 front:
         If Len(TextBoxFront.Text) = 0 Then GoTo 13
         t = Val(TextBoxFront.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
@@ -569,7 +569,7 @@ front:
         If Len(TextBoxDoing.Text) = 0 Then
             GoTo sit
         End If
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำการ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
         Zdaylow = Val(Chi(Zday))
@@ -586,7 +586,7 @@ sit:
         End If
         TextBoxT4.Text = "นั่ง"
         t = Val(TextBoxSit.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
         Zdaylow = Val(Chi(Zday))
@@ -600,7 +600,7 @@ sit:
 front:
         If Len(TextBoxFront.Text) = 0 Then GoTo 13
         t = Val(TextBoxFront.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
@@ -646,7 +646,7 @@ front:
         If Len(TextBoxDoing.Text) = 0 Then
             GoTo sit
         End If
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
         Zdaylow = Val(Chi(Zday))
@@ -670,7 +670,7 @@ sit:
         End If
         TextBoxT4.Text = "นั่ง"
         t = Val(TextBoxSit.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
         Zdaylow = Val(Chi(Zday))
@@ -690,7 +690,7 @@ sit:
 front:
         If Len(TextBoxFront.Text) = 0 Then GoTo 13
         t = Val(TextBoxFront.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
@@ -741,7 +741,7 @@ front:
         If Len(TextBoxDoing.Text) = 0 Then
             GoTo sit
         End If
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Oong(Dl))
@@ -757,7 +757,7 @@ sit:
         End If
         TextBoxT4.Text = "นั่ง"
         t = Val(TextBoxSit.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Oong(Dl))
         SitD = DirQi
@@ -770,7 +770,7 @@ sit:
 front:
         If Len(TextBoxFront.Text) = 0 Then GoTo 13
         t = Val(TextBoxFront.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Oong(Dl))
@@ -813,7 +813,7 @@ front:
         If Len(TextBoxDoing.Text) = 0 Then
             GoTo sit
         End If
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
         Zdaytop = Val(Chi(Zday))
@@ -830,7 +830,7 @@ sit:
         End If
         TextBoxT4.Text = "นั่ง"
         t = Val(TextBoxSit.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Oong(Dl))
         SitD = DirQi
@@ -843,7 +843,7 @@ sit:
 front:
         If Len(TextBoxFront.Text) = 0 Then GoTo 13
         t = Val(TextBoxFront.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Oong(Dl))
@@ -886,16 +886,16 @@ front:
         If Len(TextBoxDoing.Text) = 0 Then
             GoTo sit
         End If
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Oong(Dl))
         DoingD = DirQi
-        ' CheckGBPK compares the direction's Oong value with the day's Oong value. Matches here go
-        ' to the upper row (U2 to U4).
+        ' CheckGBPK compares the direction's Oong value with the day's Oong value. Matches go to
+        ' the lower row (L2 to L4), as in the other ยุค rules.
         a = CheckGBPK(DirQi, Zdaylow)
         If a = 1 Then
-            TextBoxU2.Text = "+"
+            TextBoxL2.Text = "+"
             nsum += 1
         End If
 sit:
@@ -904,20 +904,20 @@ sit:
         End If
         TextBoxT4.Text = "นั่ง"
         t = Val(TextBoxSit.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Oong(Dl))
         SitD = DirQi
 
         a = CheckGBPK(DirQi, Zdaylow)
         If a = 1 Then
-            TextBoxU4.Text = "+"
+            TextBoxL4.Text = "+"
             nsum += 1
         End If
 front:
         If Len(TextBoxFront.Text) = 0 Then GoTo 13
         t = Val(TextBoxFront.Text)
-        Dl = Int(t / 5.625) + 1
+        Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Oong(Dl))
@@ -925,7 +925,7 @@ front:
 
         a = CheckGBPK(DirQi, Zdaylow)
         If a = 1 Then
-            TextBoxU3.Text = "+"
+            TextBoxL3.Text = "+"
             nsum += 1
         End If
 

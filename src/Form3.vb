@@ -141,17 +141,17 @@ Public Class Form3
 
         ' Change dgt to chi
         R = Val(Form2.TextBoxDoing.Text) 'DR
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         RR = Val(Chi(R0))
         DoingD = RR
 
         R = Val(Form2.TextBoxSit.Text) 'Sit
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         RR = Val(Chi(R0))
         SitD = RR
 
         R = Val(Form2.TextBoxFront.Text) 'Front
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         RR = Val(Chi(R0))
         FrontD = RR
 
@@ -199,15 +199,15 @@ Public Class Form3
         End If
 
         R = Val(Form2.TextBoxDoing.Text) 'DR
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         DoingD = Val(Chi(R0))
 
         R = Val(Form2.TextBoxSit.Text) 'Sit
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         SitD = Val(Chi(R0))
 
         R = Val(Form2.TextBoxFront.Text) 'Front
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         FrontD = Val(Chi(R0))
 
         Dim byy As Short
@@ -256,15 +256,15 @@ Public Class Form3
 
         ' Change dgt to chi
         R = Val(Form2.TextBoxDoing.Text) 'DR
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         DoingD = Val(Chi(R0))
 
         R = Val(Form2.TextBoxSit.Text) 'Sit
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         SitD = Val(Chi(R0))
 
         R = Val(Form2.TextBoxFront.Text) 'Front
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         FrontD = Val(Chi(R0))
 
         Dim byy As Short
@@ -312,17 +312,17 @@ Public Class Form3
 
         ' Change dgt to chi
         R = Val(Form2.TextBoxDoing.Text) 'DR
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         RR = Val(Chi(R0))
         DoingD = RR
 
         R = Val(Form2.TextBoxSit.Text) 'Sit
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         RR = Val(Chi(R0))
         SitD = RR
 
         R = Val(Form2.TextBoxFront.Text) 'Front
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         RR = Val(Chi(R0))
         FrontD = RR
 
@@ -336,16 +336,16 @@ Public Class Form3
             Select Case DirectionA
 
                 Case 1
-                    GetNewOKDate3(byy, DoingD)
+                    GetNewOKDate3(byy + 6, DoingD)
                 Case 2
-                    GetNewOKDate3(byy, SitD)
+                    GetNewOKDate3(byy + 6, SitD)
                 Case 3
-                    GetNewOKDate3(byy, FrontD)
+                    GetNewOKDate3(byy + 6, FrontD)
             End Select
 
 
-            ' The day list here comes from case 1 of GetNewOKDate3, while the period search uses
-            ' type 7.
+            ' byy + 6 selects case 7 of GetNewOKDate3, the combined rule that the period search
+            ' uses too.
             TimeType = 7 'exact 2,10
         End If
 
@@ -373,15 +373,15 @@ Public Class Form3
 
         ' Change dgt to Ong
         R = Val(Form2.TextBoxDoing.Text) 'DR
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         DoingD = Val(Oong(R0))
 
         R = Val(Form2.TextBoxSit.Text) 'Sit
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         SitD = Val(Oong(R0))
 
         R = Val(Form2.TextBoxFront.Text) 'Front
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         FrontD = Val(Oong(R0))
 
         Dim byy As Short
@@ -433,15 +433,15 @@ Public Class Form3
 
         ' Change dgt to Ong
         R = Val(Form2.TextBoxDoing.Text) 'DR
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         DoingD = Val(Oong(R0))
 
         R = Val(Form2.TextBoxSit.Text) 'Sit
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         SitD = Val(Oong(R0))
 
         R = Val(Form2.TextBoxFront.Text) 'Front
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         FrontD = Val(Oong(R0))
 
         Dim byy As Short
@@ -488,15 +488,15 @@ Public Class Form3
 
         ' Change dgt to Ong
         R = Val(Form2.TextBoxDoing.Text) 'DR
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         DoingD = Val(Oong(R0))
 
         R = Val(Form2.TextBoxSit.Text) 'Sit
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         SitD = Val(Oong(R0))
 
         R = Val(Form2.TextBoxFront.Text) 'Front
-        R0 = Int((R) / 5.625) + 1
+        R0 = Int((R) / 5.625) Mod 64 + 1
         FrontD = Val(Oong(R0))
 
         Dim byy As Short

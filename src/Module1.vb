@@ -433,14 +433,14 @@ Module Module1
         M = PI2 * FRAC2(M, 360)
         Dim dE As Double, Oo As Double
         GetEa = M
-        Do While dE < 0.000001
+        Do
             Dim x As Double = Kep(GetEa, e, M)
             Oo = 1 - e * Math.Cos(GetEa)
             If x = 0 Then Exit Do
             Dim x1 As Double = -x / Oo
             dE = Math.Abs(x1)
             GetEa = GetEa + x1
-        Loop
+        Loop Until dE < 0.000001
     End Function
 
     ' function

@@ -64,6 +64,12 @@ Public Class Form1Tests
                    f.TextBoxDay.Text = "15" : f.TextBoxMonth.Text = "06" : f.TextBoxYear.Text = "2567" : f.TextBoxHour.Text = "10" : f.TextBoxMinute.Text = "30"
                    f.ButtonCal.PerformClick()
                    Assert.Equal("甲辰庚午庚戌辛巳", Ui.Pillars())
+
+                   ' At 08:18 on 4 Jan 2000 the sun's mean anomaly is within 0.002 degrees of 0; the
+                   ' Kepler solver stops once its step is small, and the chart is drawn.
+                   f.TextBoxDay.Text = "04" : f.TextBoxMonth.Text = "01" : f.TextBoxYear.Text = "2543" : f.TextBoxHour.Text = "08" : f.TextBoxMinute.Text = "18"
+                   f.ButtonCal.PerformClick()
+                   Assert.Equal("己卯丙子辛酉壬辰", Ui.Pillars())
                End Sub)
     End Sub
 
@@ -95,6 +101,10 @@ Public Class Form1Tests
                    f.TextBoxHour.Text = "09"
                    Assert.True(f.ValidateChildren())
                    Assert.Equal({"07", "12", "09"}, {f.TextBoxDay.Text, f.TextBoxMonth.Text, f.TextBoxHour.Text})
+                   ' A number that is no whole number passes unpadded, for Cal to report.
+                   f.TextBoxMonth.Text = "1.5"
+                   Assert.True(f.ValidateChildren())
+                   Assert.Equal("1.5", f.TextBoxMonth.Text)
                    f.TextBoxMonth.Text = "1x"
                    Assert.False(f.ValidateChildren())
                    Assert.Equal("1x", f.TextBoxMonth.Text)
@@ -126,6 +136,14 @@ Public Class Form1Tests
                    Assert.Equal({"10", "2", "2567"}, {f.TextBoxDay.Text, f.TextBoxMonth.Text, f.TextBoxYear.Text.Trim()})
                    ' 10 Feb 2024 is a 甲辰 day.
                    Assert.Equal({1, 5}, {Fengshui.Du, Fengshui.Dlow})
+
+                   ' Boxes that make no date open the calendar where it was.
+                   For Each day In {"31", "1.5"}
+                       f.TextBoxDay.Text = day : f.TextBoxMonth.Text = "02"
+                       f.ButtonDay.PerformClick()
+                       Assert.True(f.PanelSelectDate.Visible)
+                       Assert.Equal(New Date(2024, 2, 10), f.MonthCalendar1.SelectionStart)
+                   Next
                End Sub)
     End Sub
 
@@ -150,6 +168,12 @@ Public Class Form1Tests
                    Assert.Equal({"23", "45"}, {f.TextBoxHour.Text, f.TextBoxMinute.Text})
                    ' 23:45 is the 子 hour of the next day, 辛亥.
                    Assert.Equal({1, 8, 12}, {Fengshui.Hl, Fengshui.Du, Fengshui.Dlow})
+
+                   ' An hour beyond the picker or a minute that is no whole number leaves it as it was.
+                   f.TextBoxHour.Text = "25" : f.TextBoxMinute.Text = "7.5"
+                   f.ButtonTime.PerformClick()
+                   Assert.True(f.PanelSelectTime.Visible)
+                   Assert.Equal({23D, 45D}, {f.NumericUpDownHour.Value, f.NumericUpDownMin.Value})
                End Sub)
     End Sub
 
@@ -161,7 +185,10 @@ Public Class Form1Tests
                    f.RadioButtonFemale.PerformClick()
                    Assert.Null(f.PictureBoxLS1.Image)
 
-                   f.TextBoxMonth.Text = "01" : f.TextBoxYear.Text = "2543" : f.TextBoxHour.Text = "12" : f.TextBoxMinute.Text = "00"
+                   f.TextBoxMonth.Text = "01" : f.TextBoxYear.Text = "25x3" : f.TextBoxHour.Text = "12" : f.TextBoxMinute.Text = "00"
+                   Assert.Equal({"กรุณาป้อนตัวเลขในช่องปีเท่านั้น"}, Ui.Dialogs(Sub() f.RadioButtonMale.PerformClick()))
+                   Assert.Null(f.PictureBoxLS1.Image)
+                   f.TextBoxYear.Text = "2543"
                    f.RadioButtonMale.PerformClick()
                    Assert.Equal({2, 12}, {Fengshui.ls(1), Fengshui.lb(1)})
                    f.RadioButtonFemale.PerformClick()

@@ -36,6 +36,11 @@ Public Class Form2Tests
                    f2.TextBoxDoing.Text = "25"
                    f2.MenuItem1_1.PerformClick()
                    Assert.Equal({"+", "ทำ"}, {f2.TextBoxU2.Text, f2.TextBoxT2.Text})
+                   ' 360 degrees is north again, sector 1 (Chi 1), which CheckGB2 rejects.
+                   f2.TextBoxDoing.Text = "360"
+                   f2.MenuItem1_1.PerformClick()
+                   Assert.Equal({"", "ทำ"}, {f2.TextBoxU2.Text, f2.TextBoxT2.Text})
+                   f2.TextBoxDoing.Text = "25"
 
                    ' The same-Oong rule marks the hour in the lower row and labels the birth year above.
                    f2.MenuItem1_6.PerformClick()

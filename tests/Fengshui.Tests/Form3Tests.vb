@@ -36,6 +36,13 @@ Public Class Form3Tests
                    ' Sitting Chi 6 rules out the 3rd (day Chi 7) that the day-only rule lists.
                    Assert.Equal({"11", "14", "20", "26", "28"}, Ui.Items(f3.ListBoxDay).Select(Function(r) r.Substring(0, 2)))
                    Assert.EndsWith("-   6     4", Ui.Items(f3.ListBoxDay)(0))
+
+                   ' Sitting 360 is sector 1 (Chi 1). The combined rule passes only days of Chi 4 or
+                   ' 9, so the 5th (壬戌, Chi 4) joins although CheckGB2 rejects it against month Chi 6.
+                   f2.TextBoxSit.Text = "360"
+                   f3.MenuItem2_4.PerformClick()
+                   Assert.Equal({"05", "11", "14", "20", "26", "28"}, Ui.Items(f3.ListBoxDay).Select(Function(r) r.Substring(0, 2)))
+                   Assert.EndsWith("-   1     4", Ui.Items(f3.ListBoxDay)(0))
                End Sub)
     End Sub
 

@@ -19,8 +19,9 @@ Friend Module Ui
                                           End Try
                                       End Sub)
         t.SetApartmentState(Threading.ApartmentState.STA)
+        t.IsBackground = True
         t.Start()
-        t.Join()
+        Assert.True(t.Join(TimeSpan.FromMinutes(1)), "The test did not finish within a minute.")
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
