@@ -57,7 +57,7 @@ Partial Public Class Form1
         If TextBoxMonth.Text.Length = 1 Then TextBoxMonth.Text = "0" & TextBoxMonth.Text
         ' The year box holds the Thai Buddhist year, which is the Gregorian year plus 543. Str
         ' adds a leading space, which Integer.Parse accepts.
-        Me.TextBoxYear.Text = Str(Integer.Parse(D2.Year.ToString) + 543)
+        Me.TextBoxYear.Text = Str(D2.Year + 543)
 
         TextBoxHour.Text = D2.Hour.ToString
         If TextBoxHour.Text.Length = 1 Then TextBoxHour.Text = "0" & TextBoxHour.Text
@@ -182,23 +182,23 @@ Partial Public Class Form1
 
 
     Private Sub ShowMiddle()
-        PictureBoxLS1.Image = ImageListUp.Images(ls(CInt(1)) - 1)
-        PictureBoxLS2.Image = ImageListUp.Images(ls(CInt(2)) - 1)
-        PictureBoxLS3.Image = ImageListUp.Images(ls(CInt(3)) - 1)
-        PictureBoxLS4.Image = ImageListUp.Images(ls(CInt(4)) - 1)
-        PictureBoxLS5.Image = ImageListUp.Images(ls(CInt(5)) - 1)
-        PictureBoxLS6.Image = ImageListUp.Images(ls(CInt(6)) - 1)
-        PictureBoxLS7.Image = ImageListUp.Images(ls(CInt(7)) - 1)
-        PictureBoxLS8.Image = ImageListUp.Images(ls(CInt(8)) - 1)
+        PictureBoxLS1.Image = ImageListUp.Images(ls(1) - 1)
+        PictureBoxLS2.Image = ImageListUp.Images(ls(2) - 1)
+        PictureBoxLS3.Image = ImageListUp.Images(ls(3) - 1)
+        PictureBoxLS4.Image = ImageListUp.Images(ls(4) - 1)
+        PictureBoxLS5.Image = ImageListUp.Images(ls(5) - 1)
+        PictureBoxLS6.Image = ImageListUp.Images(ls(6) - 1)
+        PictureBoxLS7.Image = ImageListUp.Images(ls(7) - 1)
+        PictureBoxLS8.Image = ImageListUp.Images(ls(8) - 1)
 
-        PictureBoxLB1.Image = ImageListLow.Images(lb(CInt(1)) - 1)
-        PictureBoxLB2.Image = ImageListLow.Images(lb(CInt(2)) - 1)
-        PictureBoxLB3.Image = ImageListLow.Images(lb(CInt(3)) - 1)
-        PictureBoxLB4.Image = ImageListLow.Images(lb(CInt(4)) - 1)
-        PictureBoxLB5.Image = ImageListLow.Images(lb(CInt(5)) - 1)
-        PictureBoxLB6.Image = ImageListLow.Images(lb(CInt(6)) - 1)
-        PictureBoxLB7.Image = ImageListLow.Images(lb(CInt(7)) - 1)
-        PictureBoxLB8.Image = ImageListLow.Images(lb(CInt(8)) - 1)
+        PictureBoxLB1.Image = ImageListLow.Images(lb(1) - 1)
+        PictureBoxLB2.Image = ImageListLow.Images(lb(2) - 1)
+        PictureBoxLB3.Image = ImageListLow.Images(lb(3) - 1)
+        PictureBoxLB4.Image = ImageListLow.Images(lb(4) - 1)
+        PictureBoxLB5.Image = ImageListLow.Images(lb(5) - 1)
+        PictureBoxLB6.Image = ImageListLow.Images(lb(6) - 1)
+        PictureBoxLB7.Image = ImageListLow.Images(lb(7) - 1)
+        PictureBoxLB8.Image = ImageListLow.Images(lb(8) - 1)
     End Sub
 
     ''' <summary>
@@ -245,49 +245,49 @@ Partial Public Class Form1
         ' Stepping down from 1 gives 0 rather than a negative value, so 0 is mapped to 12 here.
         If lpb0 = 0 Then lpb0 = 12
         lpb1 = ji(lpb0)
-        lb(CInt(1)) = lpb0
+        lb(1) = lpb0
 
         lpb0 = lpb0 + FW
         If lpb0 > 12 Or lpb0 < 0 Then lpb0 = lpb0 - 12 * FW
         If lpb0 = 0 Then lpb0 = 12
         lpb2 = ji(lpb0)
-        lb(CInt(2)) = lpb0
+        lb(2) = lpb0
 
         lpb0 = lpb0 + FW
         If lpb0 > 12 Or lpb0 < 0 Then lpb0 = lpb0 - 12 * FW
         If lpb0 = 0 Then lpb0 = 12
         lpb3 = ji(lpb0)
-        lb(CInt(3)) = lpb0
+        lb(3) = lpb0
 
         lpb0 = lpb0 + FW
         If lpb0 > 12 Or lpb0 < 0 Then lpb0 = lpb0 - 12 * FW
         If lpb0 = 0 Then lpb0 = 12
         lpb4 = ji(lpb0)
-        lb(CInt(4)) = lpb0
+        lb(4) = lpb0
 
         lpb0 = lpb0 + FW
         If lpb0 > 12 Or lpb0 < 0 Then lpb0 = lpb0 - 12 * FW
         If lpb0 = 0 Then lpb0 = 12
         lpb5 = ji(lpb0)
-        lb(CInt(5)) = lpb0
+        lb(5) = lpb0
 
         lpb0 = lpb0 + FW
         If lpb0 > 12 Or lpb0 < 0 Then lpb0 = lpb0 - 12 * FW
         If lpb0 = 0 Then lpb0 = 12
         lpb6 = ji(lpb0)
-        lb(CInt(6)) = lpb0
+        lb(6) = lpb0
 
         lpb0 = lpb0 + FW
         If lpb0 > 12 Or lpb0 < 0 Then lpb0 = lpb0 - 12 * FW
         If lpb0 = 0 Then lpb0 = 12
         lpb7 = ji(lpb0)
-        lb(CInt(7)) = lpb0
+        lb(7) = lpb0
 
         lpb0 = lpb0 + FW
         If lpb0 > 12 Or lpb0 < 0 Then lpb0 = lpb0 - 12 * FW
         If lpb0 = 0 Then lpb0 = 12
         lpb8 = ji(lpb0)
-        lb(CInt(8)) = lpb0
+        lb(8) = lpb0
 
 
         lps0 = lps0 + FW
@@ -296,48 +296,48 @@ Partial Public Class Form1
         If lps0 > 10 Or lps0 < 0 Then lps0 = lps0 - 10 * FW
         If lps0 = 0 Then lps0 = 10
         lps1 = gon(lps0)
-        ls(CInt(1)) = lps0
+        ls(1) = lps0
 
         lps0 = lps0 + FW
         If lps0 > 10 Or lps0 < 0 Then lps0 = lps0 - 10 * FW
         If lps0 = 0 Then lps0 = 10
-        ls(CInt(2)) = lps0
+        ls(2) = lps0
         lps2 = gon(lps0)
 
         lps0 = lps0 + FW
         If lps0 > 10 Or lps0 < 0 Then lps0 = lps0 - 10 * FW
         If lps0 = 0 Then lps0 = 10
-        ls(CInt(3)) = lps0
+        ls(3) = lps0
         lps3 = gon(lps0)
 
         lps0 = lps0 + FW
         If lps0 > 10 Or lps0 < 0 Then lps0 = lps0 - 10 * FW
         If lps0 = 0 Then lps0 = 10
-        ls(CInt(4)) = lps0
+        ls(4) = lps0
         lps4 = gon(lps0)
 
         lps0 = lps0 + FW
         If lps0 > 10 Or lps0 < 0 Then lps0 = lps0 - 10 * FW
         If lps0 = 0 Then lps0 = 10
-        ls(CInt(5)) = lps0
+        ls(5) = lps0
         lps5 = gon(lps0)
 
         lps0 = lps0 + FW
         If lps0 > 10 Or lps0 < 0 Then lps0 = lps0 - 10 * FW
         If lps0 = 0 Then lps0 = 10
-        ls(CInt(6)) = lps0
+        ls(6) = lps0
         lps6 = gon(lps0)
 
         lps0 = lps0 + FW
         If lps0 > 10 Or lps0 < 0 Then lps0 = lps0 - 10 * FW
         If lps0 = 0 Then lps0 = 10
-        ls(CInt(7)) = lps0
+        ls(7) = lps0
         lps7 = gon(lps0)
 
         lps0 = lps0 + FW
         If lps0 > 10 Or lps0 < 0 Then lps0 = lps0 - 10 * FW
         If lps0 = 0 Then lps0 = 10
-        ls(CInt(8)) = lps0
+        ls(8) = lps0
         lps8 = gon(lps0)
     End Sub
 
