@@ -18,9 +18,7 @@ Public Class Form2
         ' row picked in Form3.ListBoxTime, with minutes set to "00".
         Select Case Form3.SelectDateTime
             Case 0
-                Dim mmtext As String = Form1.TextBoxMinute.Text
-
-                TextBoxMinute.Text = mmtext
+                TextBoxMinute.Text = Form1.TextBoxMinute.Text
                 TextBoxHour.Text = Form1.TextBoxHour.Text
                 TextBoxDay.Text = Form1.TextBoxDay.Text
             Case 1
@@ -467,9 +465,7 @@ front:
 
 13:
         ' Rule 1 tests the birth year with CheckGB2 and marks it in the top row.
-        Dim by As Short
-        by = 1
-        Call CalYear(by, 1)
+        Call CalYear(1, 1)
         Exit Sub
     End Sub
 
@@ -539,9 +535,7 @@ front:
         End If
 
 13:
-        Dim by As Short
-        by = 2
-        Call CalYear(by, 1)
+        Call CalYear(2, 1)
         Exit Sub
     End Sub
 
@@ -614,9 +608,7 @@ front:
         End If
 
 13:
-        Dim by As Short
-        by = 3
-        Call CalYear(by, 1)
+        Call CalYear(3, 1)
         Exit Sub
     End Sub
 
@@ -710,9 +702,7 @@ front:
         End If
 
 13:
-        Dim by As Short
-        by = 7
-        Call CalYear(by, 1)
+        Call CalYear(7, 1)
         Exit Sub
     End Sub
 
@@ -783,9 +773,7 @@ front:
         End If
 
 13:
-        Dim by As Short
-        by = 4
-        Call CalYear(by, 2)
+        Call CalYear(4, 2)
         Exit Sub
     End Sub
 
@@ -856,9 +844,7 @@ front:
         End If
 
 13:
-        Dim by As Short
-        by = 5
-        Call CalYear(by, 2)
+        Call CalYear(5, 2)
         Exit Sub
     End Sub
 
@@ -930,10 +916,7 @@ front:
         End If
 
 13:
-        Dim by As Short
-        by = 6
-
-        Call CalYear(by, 2)
+        Call CalYear(6, 2)
         Exit Sub
     End Sub
 

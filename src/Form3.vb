@@ -43,9 +43,7 @@ Public Class Form3
     Private Sub MenuItem1_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1_1.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim byy As Short
-        byy = 1
-        Form2.CalYear(byy, 0)
+        Form2.CalYear(1, 0)
         ' TimeType is set to the case number passed to GetNewOKDate. ButtonFind then checks
         ' periods with the same rule that chose the days.
         GetNewOKDate(1)
@@ -55,9 +53,7 @@ Public Class Form3
     Private Sub MenuItem1_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1_2.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim byy As Short
-        byy = 2
-        Form2.CalYear(byy, 0)
+        Form2.CalYear(2, 0)
         GetNewOKDate(2)
         TimeType = 2
     End Sub
@@ -65,9 +61,7 @@ Public Class Form3
     Private Sub MenuItem1_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1_3.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim byy As Short
-        byy = 3
-        Form2.CalYear(byy, 0)
+        Form2.CalYear(3, 0)
         GetNewOKDate(3)
         TimeType = 3
     End Sub
@@ -75,9 +69,7 @@ Public Class Form3
     Private Sub MenuItem1_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1_4.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim byy As Short
-        byy = 1
-        Form2.CalYear(byy, 0)
+        Form2.CalYear(1, 0)
         ' Menu item 4 uses case 7. Items 5 to 7 use cases 4 to 6, so the menu order and case
         ' numbers differ.
         GetNewOKDate(7)
@@ -87,9 +79,7 @@ Public Class Form3
     Private Sub MenuItem1_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1_5.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim byy As Short
-        byy = 2
-        Form2.CalYear(byy, 0)
+        Form2.CalYear(2, 0)
         GetNewOKDate(4)
         TimeType = 4
     End Sub
@@ -97,9 +87,7 @@ Public Class Form3
     Private Sub MenuItem1_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1_6.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim byy As Short
-        byy = 2
-        Form2.CalYear(byy, 0)
+        Form2.CalYear(2, 0)
         GetNewOKDate(5)
         TimeType = 5 'sameGBU only
 
@@ -108,9 +96,7 @@ Public Class Form3
     Private Sub MenuItem1_7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1_7.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim byy As Short
-        byy = 2
-        Form2.CalYear(byy, 0)
+        Form2.CalYear(2, 0)
         GetNewOKDate(6)
         TimeType = 6 'sameGBPK 1-3,2-4,6-8,7-9
 
@@ -121,7 +107,7 @@ Public Class Form3
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
         Dim DoingChi As Integer, SitChi As Integer, FrontChi As Integer
-        Dim R As Double, R0 As Integer, RR As Integer
+        Dim R As Double, R0 As Integer
 
         SitChi = Val(Form2.TextBoxSit.Text)
         FrontChi = Val(Form2.TextBoxFront.Text)
@@ -142,18 +128,15 @@ Public Class Form3
         ' Change dgt to chi
         R = Val(Form2.TextBoxDoing.Text) 'DR
         R0 = Int((R) / 5.625) Mod 64 + 1
-        RR = Val(Chi(R0))
-        DoingD = RR
+        DoingD = Val(Chi(R0))
 
         R = Val(Form2.TextBoxSit.Text) 'Sit
         R0 = Int((R) / 5.625) Mod 64 + 1
-        RR = Val(Chi(R0))
-        SitD = RR
+        SitD = Val(Chi(R0))
 
         R = Val(Form2.TextBoxFront.Text) 'Front
         R0 = Int((R) / 5.625) Mod 64 + 1
-        RR = Val(Chi(R0))
-        FrontD = RR
+        FrontD = Val(Chi(R0))
 
         Dim byy As Short
         byy = 1
@@ -237,7 +220,7 @@ Public Class Form3
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
         Dim DoingChi As Integer, SitChi As Integer, FrontChi As Integer
-        Dim R As Double, R0 As Integer, RR As Integer
+        Dim R As Double, R0 As Integer
 
         SitChi = Val(Form2.TextBoxSit.Text)
         FrontChi = Val(Form2.TextBoxFront.Text)
@@ -293,7 +276,7 @@ Public Class Form3
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
         Dim DoingChi As Integer, SitChi As Integer, FrontChi As Integer
-        Dim R As Double, R0 As Integer, RR As Integer
+        Dim R As Double, R0 As Integer
 
         SitChi = Val(Form2.TextBoxSit.Text)
         FrontChi = Val(Form2.TextBoxFront.Text)
@@ -313,18 +296,15 @@ Public Class Form3
         ' Change dgt to chi
         R = Val(Form2.TextBoxDoing.Text) 'DR
         R0 = Int((R) / 5.625) Mod 64 + 1
-        RR = Val(Chi(R0))
-        DoingD = RR
+        DoingD = Val(Chi(R0))
 
         R = Val(Form2.TextBoxSit.Text) 'Sit
         R0 = Int((R) / 5.625) Mod 64 + 1
-        RR = Val(Chi(R0))
-        SitD = RR
+        SitD = Val(Chi(R0))
 
         R = Val(Form2.TextBoxFront.Text) 'Front
         R0 = Int((R) / 5.625) Mod 64 + 1
-        RR = Val(Chi(R0))
-        FrontD = RR
+        FrontD = Val(Chi(R0))
 
         Dim byy As Short
         byy = 1
@@ -990,7 +970,7 @@ Public Class Form3
     ''' </summary>
     Public Sub GetOKTime(ByVal byy As Integer)
         Dim Gg As Integer, dc0 As Integer, dg0 As Integer, Hg As Integer
-        Dim dx As Integer, dy As Integer, dm As Integer, dm2 As Integer, dx1 As Integer, dy1 As Integer, dm1 As Integer
+        Dim dx As Integer, dy As Integer, dm As Integer, dm2 As Integer, dx1 As Integer, dy1 As Integer
         Dim Dog2 As String, DogTime As String
         Dim s2 As String
         Dim LastHR As Integer
@@ -1169,8 +1149,7 @@ Public Class Form3
                     dm2 = Val(Chi(Hg)) ' DR
                     Call Check64(Hu, Hl, Hg)
                     dm = Val(Chi(Hg)) ' HR
-                    dm1 = dm
-                    Gg = CheckSameGB(dm2, dm1) + CheckGB2(dm2, dm1) + CheckGB10(dm2, dm1)
+                    Gg = CheckSameGB(dm2, dm) + CheckGB2(dm2, dm) + CheckGB10(dm2, dm)
                     dx = I - 2
                     If dx <= 0 Then
                         dx = 23

@@ -36,11 +36,10 @@ Module Module1
     Public Sub MainCal()
         Dim kday As Integer, XX As Double, tem As Double, kr As Integer
         Dim XLL, XJD As Double
-        Dim com As String = Form1.TextBoxHour.Text
         YY = Yr - 543
         TZ = 7
         kday = DD
-        HR = Val(com) + MN / 60   '[======
+        HR = Val(Form1.TextBoxHour.Text) + MN / 60   '[======
         If HR >= 23 Then kday = kday + 1
         AAA = 1        'assume gregorian date
         If YY <= 1585 Then AAA = 0  'assume julian date
@@ -268,9 +267,8 @@ Module Module1
     ' function
     Public Function Convert2Deg(ByVal xy As String) As Integer
         Dim degA As Single
-        Dim num As Integer, Ci As Integer
-        num = Val(xy)
-        Ci = num
+        Dim Ci As Integer
+        Ci = Val(xy)
 
         If Ci = 11 Then
             degA = 357.1875
