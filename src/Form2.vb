@@ -166,7 +166,7 @@ Public Class Form2
         Call Check64(Du, db0, n)
         Dim Y3C, D3C As Integer
         D3C = Val(Chi(n))
-        Dim Y3O, D3O As Integer
+        Dim D3O As Integer
         D3O = Val(Oong(n))
         Dim Zu, Zl As Integer
         ' Example: a birth year of 2500 gives 2500 - 546 = 1954. That yields Zu = 1954 Mod 10 = 4

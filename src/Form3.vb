@@ -106,11 +106,7 @@ Public Class Form3
     Private Sub MenuItem2_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2_1.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim DoingChi As Integer, SitChi As Integer, FrontChi As Integer
         Dim R As Double, R0 As Integer
-
-        SitChi = Val(Form2.TextBoxSit.Text)
-        FrontChi = Val(Form2.TextBoxFront.Text)
 
         ' These messages only warn. The code carries on and uses 0 for the empty box.
         If (Len(Form2.TextBoxSit.Text) = 0) And (DirectionA = 2) Then
@@ -163,11 +159,7 @@ Public Class Form3
     Private Sub MenuItem2_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2_2.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim SitChi As Integer, FrontChi As Integer
         Dim R As Double, R0 As Integer
-
-        SitChi = Val(Form2.TextBoxSit.Text)
-        FrontChi = Val(Form2.TextBoxFront.Text)
 
         If (Len(Form2.TextBoxSit.Text) = 0) And (DirectionA = 2) Then
             MessageBox.Show(" กรุณาใส่ ทิศนั่ง  ")
@@ -219,11 +211,7 @@ Public Class Form3
     Private Sub MenuItem2_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2_3.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim DoingChi As Integer, SitChi As Integer, FrontChi As Integer
         Dim R As Double, R0 As Integer
-
-        SitChi = Val(Form2.TextBoxSit.Text)
-        FrontChi = Val(Form2.TextBoxFront.Text)
 
         If (Len(Form2.TextBoxSit.Text) = 0) And (DirectionA = 2) Then
             MessageBox.Show(" กรุณาใส่ ทิศนั่ง  ")
@@ -275,11 +263,7 @@ Public Class Form3
     Private Sub MenuItem2_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2_4.Click
         ListBoxDay.Items.Clear()
         ListBoxTime.Items.Clear()
-        Dim DoingChi As Integer, SitChi As Integer, FrontChi As Integer
         Dim R As Double, R0 As Integer
-
-        SitChi = Val(Form2.TextBoxSit.Text)
-        FrontChi = Val(Form2.TextBoxFront.Text)
 
         If (Len(Form2.TextBoxSit.Text) = 0) And (DirectionA = 2) Then
             MsgBox(" กรุณาใส่ ทิศนั่ง  ")
@@ -348,7 +332,6 @@ Public Class Form3
         End If
 
 
-        Dim DoingOng As Integer, SitOng As Integer, FrontOng As Integer
         Dim R As Double, R0 As Integer
 
         ' Change dgt to Ong
@@ -408,7 +391,6 @@ Public Class Form3
         End If
 
 
-        Dim DoingOng As Integer, SitOng As Integer, FrontOng As Integer
         Dim R As Double, R0 As Integer
 
         ' Change dgt to Ong
@@ -463,7 +445,6 @@ Public Class Form3
             MsgBox(" กรุณาใส่ ทิศทำการ")
         End If
 
-        Dim DoingOng As Integer, SitOng As Integer, FrontOng As Integer
         Dim R As Double, R0 As Integer
 
         ' Change dgt to Ong
@@ -525,8 +506,6 @@ Public Class Form3
         Dim Dmj As Integer, m2 As Integer, m20 As Integer, mm As Integer
         Dim Dogj As Integer, Dog2 As Integer, DogN As Integer, dx As Integer
         Dim Hg As Integer, S As String
-        Dim x, x0, X1 As Integer
-        Dim xDG As Integer
         Dim yN As Short
 
         mm = Val(Form1.TextBoxMonth.Text)
@@ -540,7 +519,6 @@ Public Class Form3
             ' HR is reread from Form1 for each day, so every day of the scan uses the same hour.
             HR = Val(Form1.TextBoxHour.Text)
             Call MainCal()
-            xDG = 0 'day good
             Select Case byy
 
                 Case 1
@@ -700,7 +678,6 @@ Public Class Form3
                 ' Each of the two pairs, day-month and day-year, is scored by three rules: 2, 10
                 ' and same.
                 Case 7
-                    xDG = 0
                     Call Check64(Du, db0, Hg)
                     Dog2 = Val(Chi(Hg))
                     Call Check64(Yu, Yl, Hg)
@@ -754,12 +731,10 @@ Public Class Form3
         ' here and restored after the loop.
         LastDD = DD
 
-        Dim Dmj As Integer, m2 As Integer, m20 As Integer, mm As Integer
+        Dim Dmj As Integer, mm As Integer
         Dim Dogj As Integer, Dog2 As Integer, DogN As Integer
         Dim fCHI As Integer, fDog As Integer, fDogN As Integer, fYRB As Integer
         Dim Hg As Integer, S As String
-        Dim x, x0, X1 As Integer
-        Dim xDG As Integer
         Dim yN As Short
 
         mm = Val(Form1.TextBoxMonth.Text)
@@ -969,9 +944,8 @@ Public Class Form3
     ''' value. It fills ListBoxTime and gTime, and stores the end hour of each listed period.
     ''' </summary>
     Public Sub GetOKTime(ByVal byy As Integer)
-        Dim Gg As Integer, dc0 As Integer, dg0 As Integer, Hg As Integer
-        Dim dx As Integer, dy As Integer, dm As Integer, dm2 As Integer, dx1 As Integer, dy1 As Integer
-        Dim Dog2 As String, DogTime As String
+        Dim Gg As Integer, Hg As Integer
+        Dim dx As Integer, dy As Integer, dm As Integer, dm2 As Integer
         Dim s2 As String
         Dim LastHR As Integer
         Dim yN As Short
