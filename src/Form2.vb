@@ -392,13 +392,13 @@ Public Class Form2
         clearText()
         TextBoxMsg.Text = "ชี่ ธาตุสัมพันธ์  (ให้กำเนิด,พิฆาต)"
 
-        Dim a, Zday, Zdaylow, Dl, DirQi As Integer
+        Dim a, Zday, Zdaytop, Dl, DirQi As Integer
         Dim t As Double
         Dim nsum As Integer
         Call ShowGBqiCal(Yu, Yl, Mu, Ml, Du, db0, Hu, Hl, nsum)
         Call Check64(Du, db0, Zday)
 
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
 
         Dim b1, b2 As Integer
         b1 = Val(TextBoxSit.Text)
@@ -422,12 +422,12 @@ Public Class Form2
         Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         DirQi = Val(Chi(Dl))
         ' DoingD, SitD and FrontD keep the last direction values so they can be read outside this
         ' handler.
         DoingD = DirQi
-        a = CheckGB2(DirQi, Zdaylow)
+        a = CheckGB2(DirQi, Zdaytop)
         If a = 1 Then
             TextBoxU2.Text = "+"
             nsum += 1
@@ -440,10 +440,10 @@ sit:
         t = Val(TextBoxSit.Text)
         Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         DirQi = Val(Chi(Dl))
         SitD = DirQi
-        a = CheckGB2(DirQi, Zdaylow)
+        a = CheckGB2(DirQi, Zdaytop)
         If a = 1 Then
             TextBoxU4.Text = "+"
             nsum += 1
@@ -454,10 +454,10 @@ front:
         Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         DirQi = Val(Chi(Dl))
         FrontD = DirQi
-        a = CheckGB2(DirQi, Zdaylow)
+        a = CheckGB2(DirQi, Zdaytop)
         If a = 1 Then
             TextBoxU3.Text = "+"
             nsum += 1
@@ -472,13 +472,13 @@ front:
     Private Sub MenuItem1_2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1_2.Click
         clearText()
         TextBoxMsg.Text = "ชี่สัมพันธ์ 5,10,15"
-        Dim a, Zday, Zdaylow, Dl, DirQi As Integer
+        Dim a, Zday, Zdaytop, Dl, DirQi As Integer
         Dim t As Double
         Dim nsum As Short
         Call ShowGBqi10(Yu, Yl, Mu, Ml, Du, db0, Hu, Hl, nsum)
         Call Check64(Du, db0, Zday)
 
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
 
         Dim b1, b2 As Integer
         b1 = Val(TextBoxSit.Text)
@@ -494,10 +494,10 @@ front:
         Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำการ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         DirQi = Val(Chi(Dl))
         DoingD = DirQi
-        a = CheckGB10(DirQi, Zdaylow)
+        a = CheckGB10(DirQi, Zdaytop)
         If a = 1 Then
             TextBoxU2.Text = "+"
             nsum += 1
@@ -509,11 +509,11 @@ sit:
         Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
 
         SitD = DirQi
 
-        a = CheckGB10(DirQi, Zdaylow)
+        a = CheckGB10(DirQi, Zdaytop)
         If a = 1 Then
             TextBoxU4.Text = "+"
             nsum += 1
@@ -525,10 +525,10 @@ front:
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         FrontD = DirQi
 
-        a = CheckGB10(DirQi, Zdaylow)
+        a = CheckGB10(DirQi, Zdaytop)
         If a = 1 Then
             TextBoxU3.Text = "+"
             nsum += 1
@@ -543,13 +543,13 @@ front:
         clearText()
         TextBoxMsg.Text = "ชี่เดียวกัน"
 
-        Dim a, Zday, Zdaylow, Dl, DirQi As Integer
+        Dim a, Zday, Zdaytop, Dl, DirQi As Integer
         Dim t As Double
         Dim nsum As Integer
         Call ShowGBsameQi(Yu, Yl, Mu, Ml, Du, db0, Hu, Hl, nsum)
         Call Check64(Du, db0, Zday)
 
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
 
         Dim b1, b2 As Integer
         b1 = Val(TextBoxSit.Text)
@@ -566,10 +566,10 @@ front:
         Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำการ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         DirQi = Val(Chi(Dl))
         DoingD = DirQi
-        a = CheckSameGB(DirQi, Zdaylow)
+        a = CheckSameGB(DirQi, Zdaytop)
         If a = 1 Then
             TextBoxU2.Text = "+"
             nsum += 1
@@ -583,10 +583,10 @@ sit:
         Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         SitD = DirQi
 
-        a = CheckSameGB(DirQi, Zdaylow)
+        a = CheckSameGB(DirQi, Zdaytop)
         If a = 1 Then
             TextBoxU4.Text = "+"
             nsum += 1
@@ -598,10 +598,10 @@ front:
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         FrontD = DirQi
 
-        a = CheckSameGB(DirQi, Zdaylow)
+        a = CheckSameGB(DirQi, Zdaytop)
         If a = 1 Then
             TextBoxU3.Text = "+"
             nsum += 1
@@ -616,7 +616,7 @@ front:
         clearText()
         TextBoxMsg.Text = " ชี่ ทุกๆความสัมพันธ์"
 
-        Dim a, b, Zday, Zdaylow, Dl, DirQi As Integer
+        Dim a, b, Zday, Zdaytop, Dl, DirQi As Integer
         Dim t As Double
         Dim nsum As Integer
         ' ShowGBqiCal has to run first. It blanks U5, U6 and U8 when it finds no match, so calling
@@ -625,7 +625,7 @@ front:
         Call ShowGBqi10(Yu, Yl, Mu, Ml, Du, db0, Hu, Hl, nsum)
         Call ShowGBsameQi(Yu, Yl, Mu, Ml, Du, db0, Hu, Hl, nsum)
         Call Check64(Du, db0, Zday)
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         Dim b1, b2 As Integer
         b1 = Val(TextBoxSit.Text)
         b2 = Val(TextBoxFront.Text)
@@ -641,16 +641,16 @@ front:
         Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         DirQi = Val(Chi(Dl))
         DoingD = DirQi
-        a = CheckGB2(DirQi, Zdaylow)
+        a = CheckGB2(DirQi, Zdaytop)
         ' b starts at 0 from its Dim. It is reset before sitting and again before facing, so each
         ' direction is counted on its own, and any one of the three tests is enough for a "+".
         b += a
-        a = CheckGB10(DirQi, Zdaylow)
+        a = CheckGB10(DirQi, Zdaytop)
         b += a
-        a = CheckSameGB(DirQi, Zdaylow)
+        a = CheckSameGB(DirQi, Zdaytop)
         b += a
         If b >= 1 Then
             TextBoxU2.Text = "+"
@@ -665,15 +665,15 @@ sit:
         Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         SitD = DirQi
 
         b = 0
-        a = CheckGB2(DirQi, Zdaylow)
+        a = CheckGB2(DirQi, Zdaytop)
         b += a
-        a = CheckGB10(DirQi, Zdaylow)
+        a = CheckGB10(DirQi, Zdaytop)
         b += a
-        a = CheckSameGB(DirQi, Zdaylow)
+        a = CheckSameGB(DirQi, Zdaytop)
         b += a
         If b >= 1 Then
             TextBoxU4.Text = "+"
@@ -686,15 +686,15 @@ front:
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
         DirQi = Val(Chi(Dl))
-        Zdaylow = Val(Chi(Zday))
+        Zdaytop = Val(Chi(Zday))
         FrontD = DirQi
 
         b = 0
-        a = CheckGB2(DirQi, Zdaylow)
+        a = CheckGB2(DirQi, Zdaytop)
         b += a
-        a = CheckGB10(DirQi, Zdaylow)
+        a = CheckGB10(DirQi, Zdaytop)
         b += a
-        a = CheckSameGB(DirQi, Zdaylow)
+        a = CheckSameGB(DirQi, Zdaytop)
         b += a
         If b >= 1 Then
             TextBoxU3.Text = "+"
@@ -709,7 +709,7 @@ front:
     Private Sub MenuItem1_5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1_5.Click
         clearText()
         TextBoxMsg.Text = "ยุคสัมพันธ์  10"
-        Dim a, Zday, Dl, DirQi As Integer
+        Dim a, Zday, Dl, DirOong As Integer
         Dim t As Double
         Dim nsum As Short
         ' The ยุค rules compare Oong values, and their direction marks go to the lower row (L2 to
@@ -734,9 +734,9 @@ front:
         Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
-        DirQi = Val(Oong(Dl))
-        DoingD = DirQi
-        a = CheckGBU10(DirQi, Zl)
+        DirOong = Val(Oong(Dl))
+        DoingD = DirOong
+        a = CheckGBU10(DirOong, Zl)
         If a = 1 Then
             TextBoxL2.Text = "+"
             nsum += 1
@@ -749,10 +749,10 @@ sit:
         t = Val(TextBoxSit.Text)
         Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
-        DirQi = Val(Oong(Dl))
-        SitD = DirQi
+        DirOong = Val(Oong(Dl))
+        SitD = DirOong
 
-        a = CheckGBU10(DirQi, Zl)
+        a = CheckGBU10(DirOong, Zl)
         If a = 1 Then
             TextBoxL4.Text = "+"
             nsum += 1
@@ -763,10 +763,10 @@ front:
         Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
-        DirQi = Val(Oong(Dl))
-        FrontD = DirQi
+        DirOong = Val(Oong(Dl))
+        FrontD = DirOong
 
-        a = CheckGBU10(DirQi, Zl)
+        a = CheckGBU10(DirOong, Zl)
         If a = 1 Then
             TextBoxL3.Text = "+"
             nsum += 1
@@ -780,15 +780,15 @@ front:
     Private Sub MenuItem1_6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1_6.Click
         clearText()
         TextBoxMsg.Text = "ยุคเดียวกัน"
-        Dim a, Zday, Zdaytop, Dl, DirQi As Integer
+        Dim a, Zday, Zdaytop, Dl, DirOong As Integer
         Dim t As Double
         Dim nsum As Short
         Call ShowGBsameOong(Yu, Yl, Mu, Ml, Du, db0, Hu, Hl, nsum)
         Call Check64(Du, db0, Zday)
 
-        Dim Zu As Integer
-        ' Zu holds the day's Oong value. CheckSameGB below uses it for every direction.
-        Zu = Val(Oong(Zday))
+        Dim Zl As Integer
+        ' Zl holds the day's Oong value. CheckSameGB below uses it for every direction.
+        Zl = Val(Oong(Zday))
 
         Dim b1, b2 As Integer
         b1 = Val(TextBoxSit.Text)
@@ -805,9 +805,9 @@ front:
         TextBoxT2.Text = "ทำ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
         Zdaytop = Val(Chi(Zday))
-        DirQi = Val(Oong(Dl))
-        DoingD = DirQi
-        a = CheckSameGB(DirQi, Zu)
+        DirOong = Val(Oong(Dl))
+        DoingD = DirOong
+        a = CheckSameGB(DirOong, Zl)
         If a = 1 Then
             TextBoxL2.Text = "+"
             nsum += 1
@@ -820,10 +820,10 @@ sit:
         t = Val(TextBoxSit.Text)
         Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
-        DirQi = Val(Oong(Dl))
-        SitD = DirQi
+        DirOong = Val(Oong(Dl))
+        SitD = DirOong
 
-        a = CheckSameGB(DirQi, Zu)
+        a = CheckSameGB(DirOong, Zl)
         If a = 1 Then
             TextBoxL4.Text = "+"
             nsum += 1
@@ -834,10 +834,10 @@ front:
         Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
-        DirQi = Val(Oong(Dl))
-        FrontD = DirQi
+        DirOong = Val(Oong(Dl))
+        FrontD = DirOong
 
-        a = CheckSameGB(DirQi, Zu)
+        a = CheckSameGB(DirOong, Zl)
         If a = 1 Then
             TextBoxL3.Text = "+"
             nsum += 1
@@ -852,7 +852,7 @@ front:
         clearText()
         TextBoxMsg.Text = "ยุคคู่ภาคี"
 
-        Dim a, Zday, Zdaytop, Zdaylow, Dl, DirQi As Integer
+        Dim a, Zday, Zdaytop, Zdaylow, Dl, DirOong As Integer
         Dim t As Double
         Dim nsum As Integer
         Call ShowGBOongPK(Yu, Yl, Mu, Ml, Du, db0, Hu, Hl, nsum)
@@ -875,11 +875,11 @@ front:
         Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT2.Text = "ทำ"
         PictureBoxM2.Image = ImageList1.Images(Dl - 1)
-        DirQi = Val(Oong(Dl))
-        DoingD = DirQi
+        DirOong = Val(Oong(Dl))
+        DoingD = DirOong
         ' CheckGBPK compares the direction's Oong value with the day's Oong value. Matches go to
         ' the lower row (L2 to L4), as in the other ยุค rules.
-        a = CheckGBPK(DirQi, Zdaylow)
+        a = CheckGBPK(DirOong, Zdaylow)
         If a = 1 Then
             TextBoxL2.Text = "+"
             nsum += 1
@@ -892,10 +892,10 @@ sit:
         t = Val(TextBoxSit.Text)
         Dl = Int(t / 5.625) Mod 64 + 1
         PictureBoxM4.Image = ImageList1.Images(Dl - 1)
-        DirQi = Val(Oong(Dl))
-        SitD = DirQi
+        DirOong = Val(Oong(Dl))
+        SitD = DirOong
 
-        a = CheckGBPK(DirQi, Zdaylow)
+        a = CheckGBPK(DirOong, Zdaylow)
         If a = 1 Then
             TextBoxL4.Text = "+"
             nsum += 1
@@ -906,10 +906,10 @@ front:
         Dl = Int(t / 5.625) Mod 64 + 1
         TextBoxT3.Text = "หัน"
         PictureBoxM3.Image = ImageList1.Images(Dl - 1)
-        DirQi = Val(Oong(Dl))
-        FrontD = DirQi
+        DirOong = Val(Oong(Dl))
+        FrontD = DirOong
 
-        a = CheckGBPK(DirQi, Zdaylow)
+        a = CheckGBPK(DirOong, Zdaylow)
         If a = 1 Then
             TextBoxL3.Text = "+"
             nsum += 1
@@ -954,10 +954,10 @@ front:
         ' selection.
         If TextBoxYear.Text <> "" And TextBoxMonth.Text <> "" And TextBoxDay.Text <> "" And IsNumeric(TextBoxDay.Text) _
            And IsNumeric(TextBoxMonth.Text) And IsNumeric(TextBoxMinute.Text) Then
-            Dim dteper As Date
-            dteper = New Date(Integer.Parse(TextBoxYear.Text) - 543, Integer.Parse(TextBoxMonth.Text), Integer.Parse(TextBoxDay.Text))
-            MonthCalendar1.SelectionStart = dteper
-            MonthCalendar1.SelectionEnd = dteper
+            Dim TempDate As Date
+            TempDate = New Date(Integer.Parse(TextBoxYear.Text) - 543, Integer.Parse(TextBoxMonth.Text), Integer.Parse(TextBoxDay.Text))
+            MonthCalendar1.SelectionStart = TempDate
+            MonthCalendar1.SelectionEnd = TempDate
         End If
     End Sub
 
